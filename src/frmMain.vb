@@ -297,11 +297,11 @@ SkipIt:
 
                         'show entries of the current group, or all entries
                         If DecryptTripleDES(CStr(tmp.Rows(i)("Group")), MasterPass) = CurrentGroup Or CurrentGroup = "Show all" Then
+                            ReDim Preserve hChanges(DGrid1.Rows.Count)
                             DGrid1.Rows.Add(DecryptTripleDES(tmp.Rows(i)("Description").ToString, MasterPass), "", DecryptTripleDES(tmp.Rows(i)("User").ToString, MasterPass), DecryptTripleDES(tmp.Rows(i)("Password").ToString, MasterPass), "Copy", "Copy")
                             DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("Description").Tag = DecryptTripleDES(tmp.Rows(i)("Notes").ToString, MasterPass)
                             DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("UserBTN").ToolTipText = "Copy user name to clipboard"
                             DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("PassBTN").ToolTipText = "Copy password to clipboard"
-                            ReDim Preserve hChanges(DGrid1.Rows.Count - 1)
                             Dim tmpGroup As DataGridViewComboBoxCell = DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("Group")
 
 
