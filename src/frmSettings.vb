@@ -34,7 +34,7 @@ Public Class frmSettings
     Private Sub NUD1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUD1.ValueChanged
 
         ' Setting TB1.Value from code does not raise Scroll, so the two handlers never loop.
-        TB1.Value = NUD1.Value
+        If FormLoaded Then TB1.Value = NUD1.Value
 
     End Sub
 
