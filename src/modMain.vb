@@ -109,6 +109,9 @@ Module modMain
                 If Not TempTable.Columns.Contains("Group") Then
                     TempTable.Columns.Add("Group")
                 End If
+                If Not TempTable.Columns.Contains("Notes") Then
+                    TempTable.Columns.Add("Notes")
+                End If
                 
                 For i As Integer = 0 To TempTable.Rows.Count - 1
                     If modEncryption.DecryptTripleDES(TempTable.Rows(i).Item("Description").ToString, OldPass) <> Nothing Then
@@ -117,6 +120,7 @@ Module modMain
                         TempTable.Rows(i).Item("User") = modEncryption.EncryptTripleDES(modEncryption.DecryptTripleDES(TempTable.Rows(i).Item("User").ToString, OldPass), NewPass)
                         TempTable.Rows(i).Item("Password") = modEncryption.EncryptTripleDES(modEncryption.DecryptTripleDES(TempTable.Rows(i).Item("Password").ToString, OldPass), NewPass)
                         TempTable.Rows(i).Item("Group") = modEncryption.EncryptTripleDES(modEncryption.DecryptTripleDES(TempTable.Rows(i).Item("Group").ToString, OldPass), NewPass)
+                        TempTable.Rows(i).Item("Notes") = modEncryption.EncryptTripleDES(modEncryption.DecryptTripleDES(TempTable.Rows(i).Item("Notes").ToString, OldPass), NewPass)
                     End If
                 Next
                 TempTable.WriteXml("SPData.xml")
