@@ -84,8 +84,6 @@ Public Class frmcMsgBox
             txtLinkMessage.Visible = True
             txtMessage.Visible = False
         End If
-        ' Load runs after the setters, so this caption replaces any Title set before showing.
-        Me.Text = My.Application.Info.ProductName
         TopMost = AOT
     End Sub
     Private Sub txtLinkMessage_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles txtLinkMessage.LinkClicked
