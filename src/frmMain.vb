@@ -676,6 +676,7 @@ end2:
     End Sub
 
     Private Sub lvGroups_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles lvGroups.AfterLabelEdit
+        If e.Label Is Nothing Then Exit Sub
         lvGroups.Items(e.Item).Name = e.Label
 
 
