@@ -1,0 +1,29 @@
+Public Class EditTests
+    Inherits ProgramTest
+
+    <Fact>
+    Public Sub ChangesToOneEntryAreSavedByButtonAndByCtrlS()
+        Dim frm As frmMain = Start()
+        SetMasterPass("s3cret")
+        AddEntry("https://mail.example.org", "alice", "pw1", "Emails", "note one")
+        AddEntry("ftp.example.net", "bob", "pw2", "FTP", "note two")
+        Dim other As Object() = ReadXMLFile("SPData.xml").Tables("Passes").Rows(1).ItemArray
+
+        Dim row As DataGridViewRow = frm.DGrid1.Rows(0)
+        frm.DGrid1.CurrentCell = row.Cells("User")
+        row.Cells("User").Value = "alice2"
+        row.Cells("Password").Value = "pw9"
+        row.Cells("Group").Value = "Personal"
+        frm.txtNotes.Text = "note changed"
+        frm.TSbtnSaveChanges.PerformClick()
+        Assert.Equal({"https://mail.example.org", "alice2", "pw9", "note changed", "Personal"}, ReadEntries("s3cret")(0))
+        Assert.Equal(other, ReadXMLFile("SPData.xml").Tables("Passes").Rows(1).ItemArray)
+
+        frm.DGrid1.CurrentCell = frm.DGrid1.Rows(0).Cells("Password")
+        frm.DGrid1.CurrentCell.Value = "pw10"
+        Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.S))
+        Assert.Equal({"https://mail.example.org", "alice2", "pw10", "note changed", "Personal"}, ReadEntries("s3cret")(0))
+        Assert.Equal(other, ReadXMLFile("SPData.xml").Tables("Passes").Rows(1).ItemArray)
+    End Sub
+
+End Class
