@@ -579,7 +579,8 @@ end2:
     Private Sub DGrid1_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGrid1.SelectionChanged
 
 
-        If DGrid1.SelectedCells.Count > 0 Then SelectedIndex = DGrid1.SelectedCells(0).RowIndex
+        If DGrid1.SelectedCells.Count = 0 Then Exit Sub
+        SelectedIndex = DGrid1.SelectedCells(0).RowIndex
 
         UpdatingNotes = True
         txtNotes.Text = CStr(DGrid1.CurrentRow.Cells("Description").Tag)

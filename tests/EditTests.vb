@@ -26,4 +26,22 @@ Public Class EditTests
         Assert.Equal(other, ReadXMLFile("SPData.xml").Tables("Passes").Rows(1).ItemArray)
     End Sub
 
+    <Fact>
+    Public Sub ClickingFromEntryToEntryShowsAndSavesEachOnesOwnNotes()
+        Dim frm As frmMain = Start()
+        SetMasterPass("s3cret")
+        Dim notes As String() = {"note one", "note two", "note three"}
+        For i As Integer = 0 To 2
+            AddEntry("site" & i & ".example.org", "alice", "pw" & i, "Web", notes(i))
+        Next
+        For Each i As Integer In {1, 0, 2, 1, 2, 0}
+            ' Mono raises SelectionChanged twice on a click, first with no cell selected.
+            Dim cell As Rectangle = frm.DGrid1.GetCellDisplayRectangle(frm.DGrid1.Columns("Description").Index, i, False)
+            Raise(frm.DGrid1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0))
+            Assert.Equal(notes(i), frm.txtNotes.Text)
+        Next
+        frm.TSbtnSaveChanges.PerformClick()
+        Assert.Equal(notes, ReadEntries("s3cret").Select(Function(r) r(3)))
+    End Sub
+
 End Class
