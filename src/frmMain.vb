@@ -559,7 +559,7 @@ end2:
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LoadSettings()
+        If Not FormLoaded Then LoadSettings()
     End Sub
 
 

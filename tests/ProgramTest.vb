@@ -84,6 +84,15 @@ Public MustInherit Class ProgramTest
         ctl.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ctl, {args})
     End Sub
 
+    ''' <summary>Waits up to five seconds for what another process does.</summary>
+    Protected Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim waited As Integer = 0
+        While Not done() AndAlso waited < 5000
+            Threading.Thread.Sleep(50)
+            waited += 50
+        End While
+    End Sub
+
     ''' <summary>Sets the master password through frmMain's Master pass button.</summary>
     Protected Sub SetMasterPass(ByVal pass As String, Optional ByVal save As Boolean = False)
         WhenShown(Of frmPass)(Sub(f)
