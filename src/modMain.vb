@@ -70,6 +70,7 @@ Module modMain
     Public Sub RunInBrowser(ByVal link As String)
         Try
             Dim start As New ProcessStartInfo(link)
+            If Environment.OSVersion.Platform = PlatformID.Unix Then start = New ProcessStartInfo("xdg-open", """" & link & """")
             start.UseShellExecute = True
             System.Diagnostics.Process.Start(start)
         Catch ex As Exception
