@@ -16,10 +16,7 @@ Public Class BrowserTests
         Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
         Try
             Environment.SetEnvironmentVariable("PATH", bin & Path.PathSeparator & oldPath)
-            Dim cell As Rectangle = frm.DGrid1.GetCellDisplayRectangle(frm.DGrid1.Columns("Description").Index, 0, False)
-            Raise(frm.DGrid1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, cell.X + 5, cell.Y + 5, 0))
-            Raise(frm.DGrid1, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, cell.X + 5, cell.Y + 5, 0))
-            Raise(frm.DGrid1, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, cell.X + 5, cell.Y + 5, 0))
+            ClickDescription(0, MouseButtons.Right)
             Assert.True(frm.mnuRunInBrowser.Enabled)
             frm.mnuRunInBrowser.PerformClick()
             WaitFor(Function() File.Exists(opened) AndAlso File.ReadAllText(opened).EndsWith(vbLf))

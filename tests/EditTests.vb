@@ -36,8 +36,7 @@ Public Class EditTests
         Next
         For Each i As Integer In {1, 0, 2, 1, 2, 0}
             ' Mono raises SelectionChanged twice on a click, first with no cell selected.
-            Dim cell As Rectangle = frm.DGrid1.GetCellDisplayRectangle(frm.DGrid1.Columns("Description").Index, i, False)
-            Raise(frm.DGrid1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0))
+            ClickDescription(i, MouseButtons.Left)
             Assert.Equal(notes(i), frm.txtNotes.Text)
         Next
         frm.TSbtnSaveChanges.PerformClick()

@@ -84,6 +84,15 @@ Public MustInherit Class ProgramTest
         ctl.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(ctl, {args})
     End Sub
 
+    ''' <summary>Clicks an entry's description with the given button, through the grid's own mouse path.</summary>
+    Protected Sub ClickDescription(ByVal row As Integer, ByVal button As MouseButtons)
+        Dim cell As Rectangle = Main.DGrid1.GetCellDisplayRectangle(Main.DGrid1.Columns("Description").Index, row, False)
+        Dim args As New MouseEventArgs(button, 1, cell.X + 5, cell.Y + 5, 0)
+        For Each method As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            Raise(Main.DGrid1, method, args)
+        Next
+    End Sub
+
     ''' <summary>Waits up to five seconds for what another process does.</summary>
     Protected Shared Sub WaitFor(ByVal done As Func(Of Boolean))
         Dim waited As Integer = 0
