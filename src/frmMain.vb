@@ -215,7 +215,7 @@ SkipIt:
     End Sub
 
     Private Sub SaveSettings()
-        If Me.WindowState <> FormWindowState.Maximized Or Me.WindowState = FormWindowState.Minimized Then
+        If Me.WindowState <> FormWindowState.Maximized And Me.WindowState <> FormWindowState.Minimized Then
             XMLSettings.WriteSettings("Program", "Width", Me.Width, GetType(String))
             XMLSettings.WriteSettings("Program", "Height", Me.Height, GetType(String))
 
@@ -270,6 +270,7 @@ SkipIt:
                     If DGrid1.Rows.Count > 0 Then DGrid1.Rows.Clear()
                     GoTo continue2
                 End If
+                cMsgBox(ex.Message, MsgBoxStyle.OkOnly, "", "")
             Catch ex As FileNotFoundException
                 GoTo continue2
             End Try
@@ -300,6 +301,7 @@ SkipIt:
                             ReDim Preserve hChanges(DGrid1.Rows.Count)
                             DGrid1.Rows.Add(DecryptTripleDES(tmp.Rows(i)("Description").ToString, MasterPass), "", DecryptTripleDES(tmp.Rows(i)("User").ToString, MasterPass), DecryptTripleDES(tmp.Rows(i)("Password").ToString, MasterPass), "Copy", "Copy")
                             DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("Description").Tag = DecryptTripleDES(tmp.Rows(i)("Notes").ToString, MasterPass)
+                            DGrid1.Rows(DGrid1.Rows.Count - 1).Tag = i
                             DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("UserBTN").ToolTipText = "Copy user name to clipboard"
                             DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("PassBTN").ToolTipText = "Copy password to clipboard"
                             Dim tmpGroup As DataGridViewComboBoxCell = DGrid1.Rows(DGrid1.Rows.Count - 1).Cells("Group")
@@ -385,7 +387,7 @@ continue2:
                             If tmp.Rows(i)("Password") Is DBNull.Value Then tmp.Rows(i)("Password") = ""
                             If tmp.Rows(i)("Notes") Is DBNull.Value Then tmp.Rows(i)("Notes") = ""
 
-                            If DecryptTripleDES(CStr(tmp.Rows(i)("Description")), MasterPass) = DGrid1.Rows(j).Cells("Description").Value Then
+                            If i = DGrid1.Rows(j).Tag Then
                                 tmp.Rows(i)("Description") = EncryptTripleDES(DGrid1.Rows(j).Cells("Description").Value, MasterPass)
                                 tmp.Rows(i)("User") = EncryptTripleDES(DGrid1.Rows(j).Cells("User").Value, MasterPass)
                                 tmp.Rows(i)("Password") = EncryptTripleDES(DGrid1.Rows(j).Cells("Password").Value, MasterPass)
@@ -396,9 +398,8 @@ continue2:
                     End If
                 Next
 
+                tmp.WriteXml("SPData.xml")
             End If
-
-            tmp.WriteXml("SPData.xml")
 
 
 [continue]:
@@ -502,7 +503,7 @@ end2:
     Private Sub dgrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGrid1.KeyDown
         tmpKey = e.KeyCode
 
-        If e.KeyCode = Keys.C And e.Control Then
+        If e.KeyCode = Keys.C And e.Control And CStr(DGrid1.CurrentCell.Value) <> "" Then
             My.Computer.Clipboard.SetText(CStr(DGrid1.CurrentCell.Value))
         End If
     End Sub
@@ -617,7 +618,7 @@ end2:
 
     Private Sub mnubtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnubtnExit.Click
         NI1.Visible = False
-        End
+        Me.Close()
     End Sub
 
     Private Sub mnuRunInBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRunInBrowser.Click
@@ -677,7 +678,7 @@ end2:
     End Sub
 
     Private Sub lvGroups_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles lvGroups.AfterLabelEdit
-        If e.Label Is Nothing Then Exit Sub
+        If String.IsNullOrWhiteSpace(e.Label) Then e.CancelEdit = True : Exit Sub
         lvGroups.Items(e.Item).Name = e.Label
 
 
@@ -715,7 +716,7 @@ end2:
 
 
     Private Sub mnuGroupsRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGroupsRemove.Click
-        If lvGroups.SelectedItems.Count = 0 Then Exit Sub
+        If lvGroups.SelectedItems.Count = 0 OrElse lvGroups.SelectedItems(0).Index = 0 Then Exit Sub
 
 
         lvGroups.Items.RemoveAt(lvGroups.SelectedItems(0).Index)
@@ -835,10 +836,10 @@ end2:
 
     Private Sub DGrid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGrid1.CellContentClick
 
-        If DGrid1.Columns(e.ColumnIndex).CellType Is GetType(DataGridViewButtonCell) And DGrid1.Columns(e.ColumnIndex).Name = "PassBTN" Then
+        If DGrid1.Columns(e.ColumnIndex).CellType Is GetType(DataGridViewButtonCell) And DGrid1.Columns(e.ColumnIndex).Name = "PassBTN" And CStr(DGrid1.Rows(e.RowIndex).Cells("Password").Value) <> "" Then
             My.Computer.Clipboard.SetText(CStr(DGrid1.Rows(e.RowIndex).Cells("Password").Value))
 
-        ElseIf DGrid1.Columns(e.ColumnIndex).CellType Is GetType(DataGridViewButtonCell) And DGrid1.Columns(e.ColumnIndex).Name = "UserBTN" Then
+        ElseIf DGrid1.Columns(e.ColumnIndex).CellType Is GetType(DataGridViewButtonCell) And DGrid1.Columns(e.ColumnIndex).Name = "UserBTN" And CStr(DGrid1.Rows(e.RowIndex).Cells("User").Value) <> "" Then
             My.Computer.Clipboard.SetText(CStr(DGrid1.Rows(e.RowIndex).Cells("User").Value))
 
         End If

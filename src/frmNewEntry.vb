@@ -25,6 +25,8 @@ Public Class frmNewEntry
                 If EX.Message = "Root element is missing." Then
                     GoTo setschema
                 End If
+                cMsgBox(EX.Message, MsgBoxStyle.OkOnly, "", "")
+                Exit Sub
             End Try
             dt = ds.Tables("Passes")
             If IsNothing(dt) Then
@@ -66,11 +68,11 @@ setschema:
         txtDescription.Text = ""
         txtPass.Text = ""
         frmMain.RefreshData()
+        Me.Close()
     End Sub
 
     Private Sub TSbtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSbtnAdd.Click
         ClickAddNew()
-        Me.Close()
     End Sub
 
     Private Sub TSbtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSbtnCancel.Click

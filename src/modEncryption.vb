@@ -13,7 +13,7 @@ Module modEncryption
         DES.Key = hashMD5.ComputeHash(ASCIIEncoding.ASCII.GetBytes(sKey))
         DES.Mode = CipherMode.ECB
         DESEncrypter = DES.CreateEncryptor
-        Buffer = ASCIIEncoding.ASCII.GetBytes(sIn)
+        Buffer = Encoding.UTF8.GetBytes(sIn)
         Return Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
     '  Name: DecryptTripleDES  '  Inputs:    sOut - the encrypted string to decode  '       sKey - key to decrypt string with (same key used to encrypt)  '  Returns: the decrypted string  
@@ -28,7 +28,7 @@ Module modEncryption
         DES.Mode = CipherMode.ECB
         DESDecrypter = DES.CreateDecryptor
         Buffer = Convert.FromBase64String(sOut)
-        Return ASCIIEncoding.ASCII.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
+        Return Encoding.UTF8.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
     '  need to "scramble" the key in a predictable way first   '  so we can decode it again later    
     Private Function ScrambleKey(ByVal v_strKey As String) As String

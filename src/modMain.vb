@@ -27,6 +27,7 @@ Module modMain
 
     Public Function ClearTxtBox(ByRef frm As Form) As Boolean
         For Each objCtl As Control In frm.Controls
+            If TypeOf (objCtl) Is TextBox Then objCtl.Text = ""
             ClearBoxes(objCtl)
         Next
     End Function
@@ -54,6 +55,7 @@ Module modMain
     Public Sub ApplyColors(ByRef frm As Form)
         Try
             For Each objCtl As Control In frm.Controls
+                If TypeOf (objCtl) Is TextBox Or TypeOf (objCtl) Is ComboBox Or TypeOf (objCtl) Is RichTextBox Then objCtl.BackColor = NSBC
                 ColorBoxes(objCtl)
             Next
         Catch ex As Exception
@@ -87,6 +89,7 @@ Module modMain
             If ex.Message = "Root element is missing." Then
                 Return Nothing
             End If
+            Throw
         Catch ex As FileNotFoundException
             Return Nothing
         End Try

@@ -7,12 +7,12 @@ Public Class AddEntryTests
     Public Sub EntriesAreStoredEncryptedAndShownAtOnce()
         Dim frm As frmMain = Start()
         SetMasterPass("s3cret")
-        AddEntry("https://mail.example.org", "alice", "pw1", "Emails", "note one")
+        AddEntry("https://mail.example.org", "alice", "pw1", "Emails", "naïve note")
         Assert.Equal({"https://mail.example.org|Emails|alice|pw1"}, GridRows())
         AddEntry("ftp.example.net", "bob", "pw2", "FTP", "note two", frm.mnuAddNew)
         Assert.Equal({"https://mail.example.org|Emails|alice|pw1", "ftp.example.net|FTP|bob|pw2"}, GridRows())
 
-        Assert.Equal({"https://mail.example.org", "alice", "pw1", "note one", "Emails"}, ReadEntries("s3cret")(0))
+        Assert.Equal({"https://mail.example.org", "alice", "pw1", "naïve note", "Emails"}, ReadEntries("s3cret")(0))
         Dim stored As String = File.ReadAllText("SPData.xml")
         For Each plain As String In {"example", "alice", "pw1", "note", "Emails", "bob", "FTP"}
             Assert.DoesNotContain(plain, stored)
@@ -20,7 +20,7 @@ Public Class AddEntryTests
     End Sub
 
     <Fact>
-    Public Sub NoMasterPasswordOrEmptyDescriptionAddsNothing()
+    Public Sub NoMasterPasswordEmptyDescriptionOrDamagedFileAddsNothing()
         Dim frm As frmMain = Start()
         Dim seen As New List(Of String)
         AnswerBox(True, seen)
@@ -28,9 +28,29 @@ Public Class AddEntryTests
         Assert.Equal({"SimplePasswords|You cannot add new entry without master password set!"}, seen)
 
         SetMasterPass("s3cret")
-        AddEntry("", "alice", "pw1", "Emails")
+        Dim stayedOpen As Boolean
+        WhenShown(Of frmNewEntry)(Sub(f)
+                                      f.txtUser.Text = "alice"
+                                      f.TSbtnAdd.PerformClick()
+                                      stayedOpen = f.Visible
+                                      f.TSbtnCancel.PerformClick()
+                                  End Sub)
+        frm.TSbtnAdd.PerformClick()
+        Assert.True(stayedOpen)
         Assert.False(File.Exists("SPData.xml"))
         Assert.Empty(GridRows())
+
+        AddEntry("a.example", "alice", "pw1", "Web")
+        File.WriteAllText("SPData.xml", File.ReadAllText("SPData.xml").Substring(0, 100))
+        Dim damaged As String = File.ReadAllText("SPData.xml")
+        WhenShown(Of frmNewEntry)(Sub(f)
+                                      f.txtDescription.Text = "b.example"
+                                      f.TSbtnAdd.PerformClick()
+                                      f.TSbtnCancel.PerformClick()
+                                  End Sub)
+        AnswerBox(True)
+        frm.TSbtnAdd.PerformClick()
+        Assert.Equal(damaged, File.ReadAllText("SPData.xml"))
     End Sub
 
 End Class

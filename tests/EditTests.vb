@@ -6,7 +6,8 @@ Public Class EditTests
         Dim frm As frmMain = Start()
         SetMasterPass("s3cret")
         AddEntry("https://mail.example.org", "alice", "pw1", "Emails", "note one")
-        AddEntry("ftp.example.net", "bob", "pw2", "FTP", "note two")
+        ' The same description twice: a save changes only the edited entry.
+        AddEntry("https://mail.example.org", "bob", "pw2", "FTP", "note two")
         Dim other As Object() = ReadXMLFile("SPData.xml").Tables("Passes").Rows(1).ItemArray
 
         Dim row As DataGridViewRow = frm.DGrid1.Rows(0)

@@ -41,14 +41,23 @@ Public Class GroupTests
         frm.lvGroups.Items("Banking").Selected = True
         frm.mnuGroupsRemove.PerformClick()
         Assert.Equal({"Web", "FTP", "Emails", "Personal"}, Offered())
+
+        ' "Show all" is no group of its own: removing it removes none.
+        frm.lvGroups.Items(0).Selected = True
+        frm.mnuGroupsRemove.PerformClick()
+        Assert.Equal({"Web", "FTP", "Emails", "Personal"}, Offered())
     End Sub
 
     <Fact>
-    Public Sub CancelledRenameKeepsTheGroupAndRemoveStillWorks()
+    Public Sub CancelledOrEmptiedRenameKeepsTheGroupAndRemoveStillWorks()
         Dim frm As frmMain = Start()
         frm.mnuGroupsAdd.PerformClick()
         Dim before As String = File.ReadAllText("SPGroups.xml")
         EndLabelEdit("Banking", Keys.Escape)
+        Assert.Equal(before, File.ReadAllText("SPGroups.xml"))
+        Assert.Equal("New group", frm.lvGroups.SelectedItems(0).Text)
+        frm.lvGroups.SelectedItems(0).BeginEdit()
+        EndLabelEdit("", Keys.Enter)
         Assert.Equal(before, File.ReadAllText("SPGroups.xml"))
         Assert.Equal("New group", frm.lvGroups.SelectedItems(0).Text)
 

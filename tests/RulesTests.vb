@@ -29,10 +29,12 @@ Public Class RulesTests
     End Sub
 
     <Fact>
-    Public Sub ReadingAMissingOrEmptyFileGivesNothing()
+    Public Sub ReadingAMissingOrEmptyFileGivesNothingAndADamagedOneFails()
         Assert.Null(ReadXMLFile("SPData.xml"))
         File.WriteAllText("SPData.xml", "")
         Assert.Null(ReadXMLFile("SPData.xml"))
+        File.WriteAllText("SPData.xml", "<DocumentElement><Passes><Description>")
+        Assert.Throws(Of Xml.XmlException)(Function() ReadXMLFile("SPData.xml"))
     End Sub
 
 End Class
