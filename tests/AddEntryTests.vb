@@ -41,8 +41,8 @@ Public Class AddEntryTests
         Assert.Empty(GridRows())
 
         AddEntry("a.example", "alice", "pw1", "Web")
-        File.WriteAllText("SPData.xml", File.ReadAllText("SPData.xml").Substring(0, 100))
-        Dim damaged As String = File.ReadAllText("SPData.xml")
+        Dim damaged As String = File.ReadAllText("SPData.xml").Substring(0, 100)
+        File.WriteAllText("SPData.xml", damaged)
         WhenShown(Of frmNewEntry)(Sub(f)
                                       f.txtDescription.Text = "b.example"
                                       f.TSbtnAdd.PerformClick()
