@@ -45,19 +45,19 @@ Public Class frmChangePass
     Private Sub txtPass2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPass2.KeyPress
         ' Enter moves current, new, confirm, then accepts; Handled stops the key from reaching the
         ' box.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             txtPassCheck.Focus()
         End If
     End Sub
     Private Sub txtPassCheck_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPassCheck.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             ClickAccept()
         End If
     End Sub
     Private Sub txtPass1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPass1.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             txtPass2.Focus()
         End If
@@ -65,8 +65,8 @@ Public Class frmChangePass
     Private Sub txtControls_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPass1.LostFocus, txtPass2.LostFocus, txtPassCheck.LostFocus
         sender.BackColor = NSBC
     End Sub
-    Private Sub frmPass_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        If e.KeyChar = CChar(Chr(27)) Then
+    Private Sub frmChangePass_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Chr(Keys.Escape) Then
             e.Handled = True
             Me.Close()
         End If

@@ -100,7 +100,7 @@ setschema:
 
     Private Sub txtDescription_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDescription.KeyPress
         Select Case e.KeyChar
-            Case Chr(13)
+            Case Chr(Keys.Enter)
                 txtUser.Focus()
                 e.Handled = True
         End Select
@@ -108,7 +108,7 @@ setschema:
 
     Private Sub txtUser_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUser.KeyPress
         Select Case e.KeyChar
-            Case Chr(13)
+            Case Chr(Keys.Enter)
                 txtPass.Focus()
                 e.Handled = True
         End Select
@@ -116,7 +116,7 @@ setschema:
 
     Private Sub txtPass_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPass.KeyPress
         Select Case e.KeyChar
-            Case Chr(13)
+            Case Chr(Keys.Enter)
                 cboGroups.Focus()
                 e.Handled = True
         End Select
