@@ -1,6 +1,5 @@
-Imports Microsoft.VisualBasic.MsgBoxResult
 Public Class frmcMsgBox
-    Private result2 As MsgBoxResult
+    Private _Result As MsgBoxResult
     Private LinkClick As String
     Public WriteOnly Property Prompt() As String
         Set(ByVal Value As String)
@@ -29,12 +28,9 @@ Public Class frmcMsgBox
             LinkClick = Value
         End Set
     End Property
-    ''' <summary>
-    ''' The MsgBoxResult is converted to its number as text, so Ok reads "1" and Yes reads "6".
-    ''' </summary>
-    Public ReadOnly Property Result() As String
+    Public ReadOnly Property Result() As MsgBoxResult
         Get
-            Return result2
+            Return _Result
         End Get
     End Property
     Private Sub frmcMsgBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -56,13 +52,13 @@ Public Class frmcMsgBox
         ' The result is chosen by the button's caption, so the captions set in the designer and in
         ' Buttons must match these strings exactly, or the result keeps its previous value.
         If btnOK.Text = "Accept" Then
-            result2 = MsgBoxResult.Ok
+            _Result = MsgBoxResult.Ok
         ElseIf btnOK.Text = "Yes" Then
-            result2 = MsgBoxResult.Yes
+            _Result = MsgBoxResult.Yes
         End If
         Me.Close()
     End Sub
-    Private Sub btnCancel_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Cancel()
     End Sub
     Private Sub Cancel()
@@ -70,9 +66,9 @@ Public Class frmcMsgBox
         ' result.
         If Not btnCancel.Visible Then Exit Sub
         If btnCancel.Text = "Cancel" Then
-            result2 = MsgBoxResult.Cancel
+            _Result = MsgBoxResult.Cancel
         ElseIf btnCancel.Text = "No" Then
-            result2 = MsgBoxResult.No
+            _Result = MsgBoxResult.No
         End If
         Me.Close()
     End Sub
