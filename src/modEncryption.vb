@@ -2,7 +2,11 @@ Imports System.Security.Cryptography
 Imports System.Text
 
 Module modEncryption
-    '**************************************************************************  '  Name: EncryptTripleDES  '  Inputs:    sIn - the string to encrypt  '       sKey - key to encrypt string with  '  Returns: a Base-64 encoded encrypted string  
+    '**************************************************************************
+    '  Name: EncryptTripleDES
+    '  Inputs:    sIn - the string to encrypt
+    '       sKey - key to encrypt string with
+    '  Returns: a Base-64 encoded encrypted string
     Function EncryptTripleDES(ByVal sIn As String, ByVal sKey As String) As String
         On Error Resume Next
         Dim DES As New TripleDESCryptoServiceProvider
@@ -16,7 +20,10 @@ Module modEncryption
         Buffer = Encoding.UTF8.GetBytes(sIn)
         Return Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
-    '  Name: DecryptTripleDES  '  Inputs:    sOut - the encrypted string to decode  '       sKey - key to decrypt string with (same key used to encrypt)  '  Returns: the decrypted string  
+    '  Name: DecryptTripleDES
+    '  Inputs:    sOut - the encrypted string to decode
+    '       sKey - key to decrypt string with (same key used to encrypt)
+    '  Returns: the decrypted string
     Function DecryptTripleDES(ByVal sOut As String, ByVal sKey As String) As String
         On Error Resume Next
         Dim DES As New TripleDESCryptoServiceProvider
@@ -30,7 +37,8 @@ Module modEncryption
         Buffer = Convert.FromBase64String(sOut)
         Return Encoding.UTF8.GetString(DESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
-    '  need to "scramble" the key in a predictable way first   '  so we can decode it again later    
+    '  need to "scramble" the key in a predictable way first
+    '  so we can decode it again later
     Private Function ScrambleKey(ByVal v_strKey As String) As String
         On Error Resume Next
         Dim lngX As Integer
@@ -40,7 +48,6 @@ Module modEncryption
             lngX = v_strKey.Length - i + 1
             StrReturn.Append(Mid(v_strKey, lngX, 1))
         Next
-        ScrambleKey = StrReturn.ToString
         Return StrReturn.ToString
     End Function
    
