@@ -4,7 +4,6 @@ Option Explicit On
 Imports System.Xml
 Imports System.IO
 Imports System.Data
-Imports System.Windows.Forms.DataGridView
 
 Public Class frmMain
 
@@ -13,7 +12,6 @@ Public Class frmMain
     Private LinkToLaunch As String = ""
     Private FormLoaded As Boolean
     Private hChanges() As Boolean
-    Private hChangesValue() As String
     Private SelectedIndex As Integer = -1
     Private UpdatingNotes As Boolean
     Private SelCellCol, SelCellRow As Integer
@@ -29,7 +27,6 @@ Public Class frmMain
         SBC = Color.FromArgb(R, G, B)
 
 
-        tmp = New String() {CStr(0), CStr(0), CStr(0)}
         tmp = Split(XMLSettings.GetSettings("Program", "NSBC", "255,255,255", GetType(String)), ",")
         R = CInt(tmp(0))
         G = CInt(tmp(1))
@@ -122,7 +119,6 @@ Public Class frmMain
             Dim tmp As DataTable = New DataTable()
             Dim tmpds As DataSet = New DataSet()
             Dim i As Integer
-            Dim tmpCol As DataGridViewColumn
             Dim tmpCB As DataGridViewComboBoxColumn
 
             Try
@@ -182,8 +178,7 @@ SkipIt:
             End If
 
 
-            tmpCol = Me.DGrid1.Columns("Group")
-            tmpCB = tmpCol
+            tmpCB = Me.DGrid1.Columns("Group")
 
             If tmpCB.Items.Count > 0 Then tmpCB.Items.Clear()
 
@@ -289,7 +284,7 @@ SkipIt:
                 If Not tmp.Columns.Contains("Group") Then tmp.Columns.Add("Group")
                 ReDim hChanges(0)
                 For i = 0 To tmp.Rows.Count - 1
-                    If DecryptTripleDES(tmp.Rows(i)("Description").ToString, (MasterPass)) <> Nothing Then
+                    If DecryptTripleDES(tmp.Rows(i)("Description").ToString, MasterPass) <> Nothing Then
 
                         'IsDBNull(tmp.Rows(i)("Group")  added for compatibility 
                         If IsDBNull(tmp.Rows(i)("Group")) Then

@@ -19,10 +19,7 @@ Module modMain
     End Function
 
     Public Function getCursor() As Point
-        Dim RetPoint As New Point
-        RetPoint.X = Cursor.Position.X
-        RetPoint.Y = Cursor.Position.Y
-        Return RetPoint
+        Return Cursor.Position
     End Function
 
     Public Function ClearTxtBox(ByRef frm As Form) As Boolean
