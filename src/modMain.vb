@@ -23,10 +23,7 @@ Module modMain
     End Function
 
     Public Function ClearTxtBox(ByRef frm As Form) As Boolean
-        For Each objCtl As Control In frm.Controls
-            If TypeOf (objCtl) Is TextBox Then objCtl.Text = ""
-            ClearBoxes(objCtl)
-        Next
+        ClearBoxes(frm)
     End Function
 
     Private Sub ClearBoxes(ByVal actl As Control)
@@ -51,10 +48,7 @@ Module modMain
 
     Public Sub ApplyColors(ByRef frm As Form)
         Try
-            For Each objCtl As Control In frm.Controls
-                If TypeOf (objCtl) Is TextBox Or TypeOf (objCtl) Is ComboBox Or TypeOf (objCtl) Is RichTextBox Then objCtl.BackColor = NSBC
-                ColorBoxes(objCtl)
-            Next
+            ColorBoxes(frm)
         Catch ex As Exception
             cMsgBox(ex.Message & vbNewLine & ex.StackTrace)
         End Try
